@@ -43,6 +43,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.amazon.com/dp/")> _
+        Public ReadOnly Property ProductUrl() As String
+            Get
+                Return CType(Me("ProductUrl"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
