@@ -96,7 +96,7 @@ Module Module1
                 ' 0XXX XXXX
                 i = i + 1
                 Start = Start + 1
-            ElseIf (Bytes(i) And &HE0) = &HC0 And (Bytes(i + 1) And &HC0) = &H80 Then
+            ElseIf i + 1 < Length AndAlso (Bytes(i) And &HE0) = &HC0 AndAlso (Bytes(i + 1) And &HC0) = &H80 Then
                 ' 110X XXXX  10XX XXXX
                 i = i + 2
             Else
@@ -171,7 +171,7 @@ Module Module1
         www = CreateObject("Msxml2.ServerXMLHTTP")
         'open参数说明:(方法[post或get],目标地址[绝对地址或相对地址],是否异步[True异步,false同步])
         www.Open("GET", url, False)
-        www.setRequestHeader("UserAgent", "Mozilla/5.0 (compatible; MSIE 9.0; Windows NT 6.1; WOW64; Trident/5.0)")
+        www.setRequestHeader("User-Agent", "Mozilla/5.0 (compatible; MSIE 9.0; Windows NT 6.1; WOW64; Trident/5.0)")
         www.send() 'www.responseText 返回html内容
         ns = DateAndTime.Now
         ' The open call is synchronous, so this loop only waits up to about 5 seconds. When it

@@ -22,8 +22,15 @@ Namespace Msxml2
             ReadyState = 1
         End Sub
 
+        ''' <summary>
+        ''' HttpWebRequest takes User-Agent only through its own property.
+        ''' </summary>
         Public Sub setRequestHeader(ByVal name As String, ByVal value As String)
-            request.Headers(name) = value
+            If String.Equals(name, "User-Agent", System.StringComparison.OrdinalIgnoreCase) Then
+                request.UserAgent = value
+            Else
+                request.Headers(name) = value
+            End If
         End Sub
 
         ''' <summary>

@@ -84,11 +84,14 @@ Public Class RunTests
     End Sub
 
     <Fact>
-    Public Sub StopEndsTheWaitingWorkers()
+    Public Sub StopEndsTheWaitingWorkersWhateverTheBoxNowSays()
         StartBlockedRunUntilPaused()
+        Dim workers() As Threading.Thread = CType(GetType(Form3).GetField("ansixc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(driver.Form), Threading.Thread())
+        ' Closing the form instead of stopping must not leave them holding the program open.
+        Assert.True(workers(1).IsBackground And workers(2).IsBackground)
+        driver.Form.ThreadCountBox.Value = 1
         driver.Form.Button9.PerformClick()
         Assert.True(driver.WaitFor(Function() Log().Contains("已停止")))
-        Dim workers() As Threading.Thread = CType(GetType(Form3).GetField("ansixc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(driver.Form), Threading.Thread())
         Assert.True(driver.WaitFor(Function() Not workers(1).IsAlive And Not workers(2).IsAlive))
         Assert.True(driver.Form.ActiveWorkerCount <= 0)
         Assert.True(driver.Form.Button8.Enabled)
