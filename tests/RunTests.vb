@@ -86,7 +86,7 @@ Public Class RunTests
     <Fact>
     Public Sub StopEndsTheWaitingWorkersWhateverTheBoxNowSays()
         StartBlockedRunUntilPaused()
-        Dim workers() As Threading.Thread = CType(GetType(Form3).GetField("ansixc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(driver.Form), Threading.Thread())
+        Dim workers() As Threading.Thread = CType(GetType(Form3).GetField("WorkerThreads", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(driver.Form), Threading.Thread())
         ' Closing the form instead of stopping must not leave them holding the program open.
         Assert.True(workers(1).IsBackground And workers(2).IsBackground)
         driver.Form.ThreadCountBox.Value = 1
