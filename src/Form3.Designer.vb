@@ -27,7 +27,7 @@ Partial Class Form3
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.url = New System.Windows.Forms.TextBox()
+        Me.ListFileBox = New System.Windows.Forms.TextBox()
         Me.Button6 = New System.Windows.Forms.Button()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.ThreadCountBox = New System.Windows.Forms.NumericUpDown()
@@ -67,12 +67,12 @@ Partial Class Form3
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "列表文件"
         '
-        'url
+        'ListFileBox
         '
-        Me.url.Location = New System.Drawing.Point(80, 15)
-        Me.url.Name = "url"
-        Me.url.Size = New System.Drawing.Size(440, 21)
-        Me.url.TabIndex = 1
+        Me.ListFileBox.Location = New System.Drawing.Point(80, 15)
+        Me.ListFileBox.Name = "ListFileBox"
+        Me.ListFileBox.Size = New System.Drawing.Size(440, 21)
+        Me.ListFileBox.TabIndex = 1
         '
         'Button6
         '
@@ -157,7 +157,7 @@ Partial Class Form3
         Me.Controls.Add(Me.ThreadCountBox)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.url)
+        Me.Controls.Add(Me.ListFileBox)
         Me.Controls.Add(Me.Label1)
         Me.Name = "Form3"
         Me.Text = "Form3"

@@ -29,7 +29,7 @@ Public Class RunTests
 
     Private Sub Start(ByVal ParamArray asins() As String)
         IO.File.WriteAllText(list, String.Join(vbCrLf, asins) & vbCrLf)
-        driver.Form.url.Text = list
+        driver.Form.ListFileBox.Text = list
         driver.Form.Button8.PerformClick()
     End Sub
 
