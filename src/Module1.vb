@@ -16,19 +16,17 @@ Module Module1
     Public ticket As String
     Public RandomSeed As Object
     ''' <summary>
-    ''' Returns numinter characters, each a digit from 1 to 8, never 0 or 9. Int(8 * Rnd()) gives 0
-    ''' to 7 as an index into sj. A numinter of 0 gives an empty string. ff is a Byte, so numinter
-    ''' must not exceed 255.
+    ''' Returns digitCount characters, each a digit from 1 to 8, never 0 or 9. Int(8 * Rnd()) gives
+    ''' 0 to 7 as an index into sj. A digitCount of 0 gives an empty string. ff is a Byte, so
+    ''' digitCount must not exceed 255.
     ''' </summary>
-    Function getsuijistr(ByVal numinter As Object) As Object
+    Function GetRandomDigits(ByVal digitCount As Object) As Object
         Dim ff As Byte
         '=========================随机生成编号必须与采集站点编号一致
         Dim sj() As String
-        Dim sj2 As String
-        sj2 = "1,2,3,4,5,6,7,8"
-        sj = Split(sj2, ",")
+        sj = Split("1,2,3,4,5,6,7,8", ",")
         Dim s As String = ""
-        For ff = 1 To numinter
+        For ff = 1 To digitCount
             Randomize()
             s = s & sj(Int(8 * Rnd()))
         Next ff
@@ -127,13 +125,13 @@ Module Module1
 
     ''' <summary>
     ''' Removes CR, LF and tab anywhere in the string, then trims the outer spaces, so "a" &amp;
-    ''' Chr(9) &amp; "b " becomes "ab".
+    ''' vbTab &amp; "b " becomes "ab".
     ''' </summary>
     Public Function Trimd(ByVal str)
         Dim t
-        t = Replace(str, Chr(13), "") '回车   
-        t = Replace(t, Chr(10), "") '换行
-        t = Replace(t, Chr(9), "") 'tab
+        t = Replace(str, vbCr, "") '回车   
+        t = Replace(t, vbLf, "") '换行
+        t = Replace(t, vbTab, "") 'tab
         t = Trim(t)
         Trimd = t
     End Function
@@ -166,7 +164,7 @@ Module Module1
 
     Function gethtml(ByVal url As String) As Object
         On Error GoTo revh
-        Dim a, ns, ne
+        Dim ns, ne
         Dim www As Object
         www = CreateObject("Msxml2.ServerXMLHTTP")
         'open参数说明:(方法[post或get],目标地址[绝对地址或相对地址],是否异步[True异步,false同步])
@@ -184,8 +182,7 @@ Module Module1
                 Application.DoEvents()
             End If
         Loop
-        a = Module1.BytesToBstr(www.responseBody) ''firefox响应头显示为无编码
-        gethtml = a
+        gethtml = Module1.BytesToBstr(www.responseBody) ''firefox响应头显示为无编码
 revh:
 
         If Err.Number <> 0 Then
