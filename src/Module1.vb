@@ -136,7 +136,7 @@ Module Module1
         Trimd = t
     End Function
     Function BytesToBstr(ByVal Bytes)
-        Dim Stream_UTF8
+        Dim objStream
         Dim strReturn
         Dim sCodeType As String
         If IsUTF8(Bytes) Then
@@ -144,8 +144,8 @@ Module Module1
         Else
             sCodeType = "GB2312"
         End If
-        Stream_UTF8 = CreateObject("ADODB.Stream")
-        With Stream_UTF8
+        objStream = CreateObject("ADODB.Stream")
+        With objStream
             .Type = 1
             .Mode = 3
             .Open()
